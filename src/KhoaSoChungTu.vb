@@ -91,7 +91,7 @@ Public Class KhoaSoChungTu
             ' The table update and the period update commit together; any failure rolls both back
             ' in the Catch.
             obj.BeginTransaction()
-            obj.Add_NewCommand("Select * from S10T_KhoaSoCT", sys_ConData.sys_ConData.cmdType.SQLString)
+            obj.Add_NewCommand("Select * from S10T_KhoaSoCT", sys_ConData.sys_ConData.cmdType.Text)
             obj.UpdateTable(obj.Get_NewCommand, dtInfo2)
 
             If Thang > 0 And Nam > 0 Then

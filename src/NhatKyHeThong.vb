@@ -23,7 +23,7 @@ Public Class NhatKyHeThong
     End Sub
     Private Sub GetData()
         Try
-            o.Add_NewCommand("sys_GetThongTinHeThong", cmdType.cmdStored)
+            o.Add_NewCommand("sys_GetThongTinHeThong", cmdType.StoredProcedure)
             o.Add_MyParametersCommand("@LoaiNhatKy", SqlDbType.NVarChar, cboLoaiCT.aaValueCode)
             dtInfo = o.ExecCommand_ReturnTable(o.Get_NewCommand)
             g.DataSource = dtInfo

@@ -47,18 +47,18 @@ Public Class RestoreDL
             ' ROLLBACK IMMEDIATE disconnects other sessions and rolls back their open work, so
             ' RESTORE can get exclusive access.
             Cs = "use master ALTER DATABASE " & strDB & " SET SINGLE_USER WITH ROLLBACK IMMEDIATE"
-            o.Add_NewCommand(Cs, cmdType.cmdText)
+            o.Add_NewCommand(Cs, cmdType.Text)
             o.ExecCommand_NoReturn(o.Get_NewCommand)
             Cs = "use master ALTER DATABASE " & strDB & " SET RESTRICTED_USER WITH ROLLBACK IMMEDIATE"
-            o.Add_NewCommand(Cs, cmdType.cmdText)
+            o.Add_NewCommand(Cs, cmdType.Text)
             o.ExecCommand_NoReturn(o.Get_NewCommand)
             Cs = "use master restore database " & strDB & " from disk='" & strFile & "' with replace"
-            o.Add_NewCommand(Cs, cmdType.cmdText)
+            o.Add_NewCommand(Cs, cmdType.Text)
             o.ExecCommand_NoReturn(o.Get_NewCommand)
             Cs = "alter database " & strDB & " SET MULTI_USER"
-            o.Add_NewCommand(Cs, cmdType.cmdText)
+            o.Add_NewCommand(Cs, cmdType.Text)
             o.ExecCommand_NoReturn(o.Get_NewCommand)
-            o.Add_NewCommand("S_GhiLog_ThanhLyDL", cmdType.cmdStored)
+            o.Add_NewCommand("S_GhiLog_ThanhLyDL", cmdType.StoredProcedure)
             o.Add_MyParametersCommand("@Type", SqlDbType.NVarChar, 1)
             o.ExecCommand_NoReturn(o.Get_NewCommand)
             Me.Cursor = Cursors.Default

@@ -81,7 +81,7 @@ Public Class ThongTinCongTy
         Try
             GetDataControl()
             o.BeginTransaction()
-            o.Add_NewCommand("select * from CompanyInfo", sys_ConData.sys_ConData.cmdType.TextCommand)
+            o.Add_NewCommand("select * from CompanyInfo", sys_ConData.sys_ConData.cmdType.Text)
             o.UpdateTable(o.Get_NewCommand, dtInfo)
             o.CommitTransaction()
             MsgBox("Lưu thành công!", , "Thong Bao")

@@ -31,7 +31,7 @@ Public Class TinhGiaVon
         Try
             With o
                 .BeginTransaction()
-                .Add_NewCommand("S00S_TinhGiaVon", sys_ConData.sys_ConData.cmdType.StoredPro)
+                .Add_NewCommand("S00S_TinhGiaVon", sys_ConData.sys_ConData.cmdType.StoredProcedure)
                 .Add_MyParametersCommand("@Nam", SqlDbType.Int, Me.numNam.Value)
                 .Add_MyParametersCommand("@TuThang", SqlDbType.Int, Me.numTuThang.Value)
                 .Add_MyParametersCommand("@DenThang", SqlDbType.Int, Me.numDenThang.Value)
