@@ -19,9 +19,9 @@ Public Class DonViTrienKhai
         [oF].RestoreDirectory = False
         If [oF].ShowDialog = Windows.Forms.DialogResult.OK Then
             txtImageLocation.aaText = [oF].FileName
-            ' The part after the last backslash is the file name, e.g. "C:\img\logo.png" gives
-            ' "logo.png".
-            Dim arrData() As String = txtImageLocation.aaText.Split("\"c)
+            ' The part after the last backslash or slash is the file name, e.g. "C:\img\logo.png" or
+            ' "/img/logo.png" gives "logo.png".
+            Dim arrData() As String = txtImageLocation.aaText.Split("\"c, "/"c)
             txtImageName.aaText = arrData(arrData.Length - 1)
             ' A file of the same name already in PIC is used as it is and never overwritten, so
             ' that file is shown rather than the chosen one.

@@ -68,7 +68,23 @@ Public Module UI
                End Function
     End Function
 
-    Private Function AllControls(ByVal parent As Control) As List(Of Control)
+    ' A key pressed on the form (its KeyDown handlers see it first: KeyPreview).
+    Public Sub Press(ByVal f As Form, ByVal key As Keys)
+        Invoke(f, "OnKeyDown", New KeyEventArgs(key))
+    End Sub
+
+    ' A mouse click on the cell of data row row (from 1) in column col of grid g.
+    Public Sub ClickCell(ByVal g As DataGridView, ByVal row As Integer, ByVal col As String)
+        Dim r As Rectangle = g.GetCellDisplayRectangle(g.Columns(col).Index, row - 1, False)
+        Invoke(g, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0))
+        Invoke(g, "OnClick", EventArgs.Empty)
+    End Sub
+
+    Private Sub Invoke(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
+        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})
+    End Sub
+
+    Public Function AllControls(ByVal parent As Control) As List(Of Control)
         Dim all As New List(Of Control)
         For Each c As Control In parent.Controls
             all.Add(c)

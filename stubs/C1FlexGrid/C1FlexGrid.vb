@@ -83,6 +83,8 @@ Public Class C1FlexGrid
 
     Protected Overrides Sub OnColumnAdded(ByVal e As DataGridViewColumnEventArgs)
         e.Column.SortMode = DataGridViewColumnSortMode.NotSortable
+        ' As narrow as DataGridView allows, so a width of 0 to 5 can be stored and shown.
+        e.Column.MinimumWidth = 2
         MyBase.OnColumnAdded(e)
     End Sub
 
@@ -201,7 +203,7 @@ Public Class Column
             Return c.Width
         End Get
         Set(ByVal value As Integer)
-            c.Width = value
+            c.Width = Math.Max(value, c.MinimumWidth)
         End Set
     End Property
 
