@@ -7,7 +7,7 @@ Public Class ConDataTests
     End Sub
 
     Private Shared Function LogCount() As Integer
-        Return New sys_ConData.sys_ConData().ExecQuery_ReturnTable("select * from SYS_NhatKyHT").Rows.Count
+        Return Db("select * from SYS_NhatKyHT").Rows.Count
     End Function
 
     Private Shared Sub WriteLog(ByVal o As sys_ConData.sys_ConData)
@@ -43,6 +43,6 @@ Public Class ConDataTests
         dt.Rows(0)("Company") = "Công ty Mới"
         o.Add_NewCommand("select * from CompanyInfo", sys_ConData.sys_ConData.cmdType.Text)
         o.UpdateTable(o.Get_NewCommand, dt)
-        Assert.Equal("Công ty Mới", New sys_ConData.sys_ConData().ExecQuery_ReturnTable("select top 1 * from dbo.CompanyInfo").Rows(0)("Company"))
+        Assert.Equal("Công ty Mới", Db("select top 1 * from dbo.CompanyInfo").Rows(0)("Company"))
     End Sub
 End Class

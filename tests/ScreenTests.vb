@@ -175,8 +175,13 @@ Public Class ScreenTests
         Assert.Equal({"Kho", "CNPhaiThu", "CNPhaiTra", "Tien"}.Select(Function(k) $"S00S_ChuyenSoDu_{k}(@Ngay=20260331)"), Calls())
     End Sub
 
+    ' The months' locks in order, "x" locked and "." open.
+    Private Shared Function Locks(ByVal rows As IEnumerable(Of DataRow)) As String
+        Return String.Concat(rows.Select(Function(r) If(CBool(r("KhoaSo")), "x", ".")))
+    End Function
+
     Private Shared Function Locks(ByVal g As DataGridView) As String
-        Return String.Concat(CType(g.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) If(CBool(r("KhoaSo")), "x", ".")))
+        Return Locks(CType(g.DataSource, DataTable).Rows.Cast(Of DataRow))
     End Function
 
     <Fact>
@@ -199,7 +204,7 @@ Public Class ScreenTests
         ClickCell(g, 4, "KhoaSo")
         Answering(Sub() Click(f, "btnF4"))
         Assert.Equal({year - 1, 3}, Db("select * from S10T_KyKhoaSo").Rows(0).ItemArray)
-        Assert.Equal("xxx" & New String("."c, 21), String.Concat(Db("select * from S10T_KhoaSoCT order by Nam asc,Thang asc").Rows.Cast(Of DataRow).Where(Function(r) CInt(r("Nam")) >= year - 1).Select(Function(r) If(CBool(r("KhoaSo")), "x", "."))))
+        Assert.Equal("xxx" & New String("."c, 21), Locks(Db("select * from S10T_KhoaSoCT order by Nam asc,Thang asc").Rows.Cast(Of DataRow).Where(Function(r) CInt(r("Nam")) >= year - 1)))
     End Sub
 
     <Fact>
