@@ -42,7 +42,7 @@ Public Class BackupDL
         FileName = FileName & "_" & IIf(Now.Hour.ToString.Length = 1, "0" & Now.Hour.ToString, Now.Hour.ToString)
         FileName = FileName & IIf(Now.Minute.ToString.Length = 1, "0" & Now.Minute.ToString, Now.Minute.ToString)
         FileName = FileName & IIf(Now.Second.ToString.Length = 1, "0" & Now.Second.ToString, Now.Second.ToString) + ".bak"
-        ' If the dialog is cancelled, FileName keeps this default name with no folder.
+        ' If the dialog is cancelled, the box keeps its text.
         SaveFileDialog1.FileName = FileName
         SaveFileDialog1.RestoreDirectory = False ' khong lay thu muc goc
         If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
@@ -58,6 +58,8 @@ Public Class BackupDL
         Dim oInsertData As sys_ConData.sys_ConData
         Try
             Me.Cursor = Cursors.WaitCursor
+            ' The path in the box is the target, picked with "..." or typed.
+            FileName = txtFileName.aaText
             oInsertData = New sys_ConData.sys_ConData
             strPhanMem = oInsertData.DocFileText
             s1 = strPhanMem.Split(";")

@@ -61,6 +61,8 @@ Public Class DonViTrienKhai
     End Sub
 
     Private Sub GetDataControl()
+        ' With no row yet, the first save adds one.
+        If drInfo Is Nothing Then drInfo = dtInfo.Rows.Add()
         Call sys_Utility.sys_Utility.GetDataFromControl(drInfo, Me)
     End Sub
 
@@ -78,7 +80,7 @@ Public Class DonViTrienKhai
                     picLogo.ImageLocation = Application.StartupPath & "\PIC\" & txtImageName.aaText
                 End If
             Else
-                ' With an empty table only ID1 is preset to "001", and drInfo stays unset.
+                ' With an empty table only ID1 is preset to "001", and drInfo stays unset until a save.
                 txtID1.aaText = "001"
             End If
 

@@ -21,7 +21,7 @@ Public Class RestoreDL
         If dlg.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 
             Me.txtFileName.aaText = dlg.FileName
-            ' FileName is set only here, so text typed into the box is not used for the restore.
+            ' Chấp nhận reads the box again, so a typed path is used too.
             FileName = Me.txtFileName.aaText
         End If
     End Sub
@@ -39,6 +39,7 @@ Public Class RestoreDL
         Dim Cs As String
         ' Bracket-quoted with ']' doubled, so a]b becomes [a]]b].
         Dim strDB As String = "[" & Replace(Trim(arrFile(1)), "]", "]]") & "]"
+        FileName = Me.txtFileName.aaText
         ' Single quotes are doubled for the T-SQL literal: a'b.bak becomes a''b.bak.
         Dim strFile As String = Replace(FileName, "'", "''")
         Try
@@ -67,10 +68,15 @@ Public Class RestoreDL
             Me.Close()
 
         Catch ex As Exception
-            ' Any failed step skips the rest, including the return to MULTI_USER and the log
-            ' entry.
+            ' Any failed step skips the rest and the log entry; the database is still set back to
+            ' MULTI_USER, and the first error is the one shown.
             Me.Cursor = Cursors.Default
             o.RollBackTransaction()
+            Try
+                o.Add_NewCommand("alter database " & strDB & " SET MULTI_USER", cmdType.Text)
+                o.ExecCommand_NoReturn(o.Get_NewCommand)
+            Catch
+            End Try
             MsgBox("Lỗi: " & ex.Message, MsgBoxStyle.OkOnly, "Thong Bao")
 
         End Try

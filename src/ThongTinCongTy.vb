@@ -54,6 +54,8 @@ Public Class ThongTinCongTy
         End Try
     End Sub
     Private Sub GetDataControl()
+        ' With no record yet, the first save adds one.
+        If drInfo Is Nothing Then drInfo = dtInfo.Rows.Add()
         GetDataFromControl(drInfo, Me)
     End Sub
     Private Sub SetDataControl()
@@ -62,8 +64,8 @@ Public Class ThongTinCongTy
     Private Sub LoadForm()
         Try
             Call GetData()
-            ' With no stored record, drInfo stays Nothing and the controls keep their designer
-            ' defaults, Times New Roman at 36.
+            ' With no stored record, drInfo stays Nothing until a save and the controls keep their
+            ' designer defaults, Times New Roman at 36.
             If dtInfo.Rows.Count > 0 Then
                 drInfo = dtInfo.Rows(0)
                 Call SetDataControl()

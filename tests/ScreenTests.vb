@@ -61,6 +61,14 @@ Public Class ScreenTests
         Dim path As String = Beside("saved.bak")
         Assert.Matches("^KeToan_\d{6}_\d{6}\.bak$", Backup(path))
         Assert.True(IO.File.Exists(path))
+
+        ' A path typed into the box is the one used.
+        Dim typed As String = Beside("typed.bak")
+        IO.File.Delete(typed)
+        f = Open(New BackupDL)
+        Find(Of sg_Controls.sg_TextBox)(f, "txtFileName").aaText = typed
+        Assert.Equal({"ixlaNix: Đã tạo bản sao lưu"}, Answering(Sub() Click(f, "btnNhan")))
+        Assert.True(IO.File.Exists(typed))
     End Sub
 
     ' Restores through RestoreDL's "..." and Chấp nhận; returns the message boxes shown.
@@ -69,6 +77,16 @@ Public Class ScreenTests
         If path IsNot Nothing Then Answering(Sub() Click(f, "btnChonDD"), PickFile(path))
         Return Answering(Sub() Click(f, "btnNhan"))
     End Function
+
+    ' Removes every row of the table.
+    Private Shared Sub Empty(ByVal table As String)
+        Dim o As New sys_ConData.sys_ConData
+        Dim dt As DataTable = o.ExecQuery_ReturnTable("select * from " & table)
+        For Each r As DataRow In dt.Rows
+            r.Delete()
+        Next
+        o.UpdateTable(o.Get_NewCommand, dt)
+    End Sub
 
     Private Shared Sub ChangeCompany(ByVal name As String)
         Dim o As New sys_ConData.sys_ConData
@@ -80,6 +98,7 @@ Public Class ScreenTests
     <Fact>
     Public Sub RestoreBringsBackTheBackupAndLogsIt()
         Assert.StartsWith("Thong Bao: Lỗi:", Restore(Nothing).Single())
+        Assert.Equal("alter database(multi_user)", Calls().Last())
         Dim path As String = Beside("restore.bak")
         Backup(path)
         Dim seedName As Object = Cell("select Company from CompanyInfo")
@@ -87,6 +106,13 @@ Public Class ScreenTests
         Assert.Equal({"ixlaNix: Đã phục hồi"}, Restore(path))
         Assert.Equal(seedName, Cell("select Company from CompanyInfo"))
         Assert.Equal(1, Db("select * from SYS_NhatKyHT").Rows.Cast(Of DataRow).Count(Function(r) r("LoaiNhatKy").Equals("PHDL")))
+
+        ' A path typed into the box is the one used.
+        ChangeCompany("Đã đổi")
+        Dim f As RestoreDL = Open(New RestoreDL)
+        Find(Of sg_Controls.sg_TextBox)(f, "txtFileName").aaText = path
+        Assert.Equal({"ixlaNix: Đã phục hồi"}, Answering(Sub() Click(f, "btnNhan")))
+        Assert.Equal(seedName, Cell("select Company from CompanyInfo"))
     End Sub
 
     <Fact>
@@ -145,6 +171,13 @@ Public Class ScreenTests
         Dim again As DonViTrienKhai = Open(New DonViTrienKhai(New sys_ConData.sys_ConData))
         Assert.Equal({"Đơn vị Mới", "1 Lê Lợi", "999", "newlogo.png"}, {"txtTenCongTy", "txtDiaChi", "txtFax", "txtImageName"}.Select(Function(n) Find(Of sg_Controls.sg_TextBox)(again, n).aaText))
         Assert.False(Find(Of CheckBox)(again, "chkHienThi").Checked)
+
+        ' With no row yet, the first save creates it.
+        Empty("sys_DonViTrienKhai")
+        Dim first As DonViTrienKhai = Open(New DonViTrienKhai)
+        Find(Of sg_Controls.sg_TextBox)(first, "txtTenCongTy").aaText = "Đơn vị Đầu"
+        Assert.Equal({"Thong Bao: Lưu thành công!"}, Answering(Sub() Click(first, "btnF4")))
+        Assert.Equal({"001", "Đơn vị Đầu"}, Db("select ID1, TenCongTy from sys_DonViTrienKhai").Rows.Cast(Of DataRow).Single().ItemArray)
     End Sub
 
     <Fact>
@@ -162,6 +195,13 @@ Public Class ScreenTests
 
         Dim again As ThongTinCongTy = Open(New ThongTinCongTy)
         Assert.Equal({"0909", "DejaVu Serif", "36"}, {"txtTel", "txtFont", "txtSize"}.Select(Function(n) Find(Of sg_Controls.sg_TextBox)(again, n).aaText))
+
+        ' With no record yet, the first save creates it.
+        Empty("CompanyInfo")
+        Dim first As ThongTinCongTy = Open(New ThongTinCongTy)
+        Find(Of sg_Controls.sg_TextBox)(first, "txtCompany").aaText = "Công ty Đầu"
+        Assert.Equal({"Thong Bao: Lưu thành công!"}, Answering(Sub() Click(first, "btnF4")))
+        Assert.Equal("Công ty Đầu", Db("select * from CompanyInfo").Rows.Cast(Of DataRow).Single()("Company"))
     End Sub
 
     <Fact>

@@ -88,6 +88,10 @@ Public Class StandInCommand
                 End Try
                 Conn.Store = n
                 Conn.Changed()
+            Case "alter"
+                ' The user mode it sets is kept in the journal.
+                Table("StandIn_Journal").Rows.Add("alter database", Regex.Match(CommandText, "\w+_user", Opt).Value.ToLowerInvariant())
+                Conn.Changed()
         End Select
         Return Nothing
     End Function
