@@ -13,7 +13,7 @@ Public Class NhatKyHeThong
         ' This key must match the one in FormatGrid, or saved layouts won't be reloaded.
         SaveFormatGrid(g, "NhatKyHeThong." & "g", o)
     End Sub
-    Private Sub ThongTinCongTy_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub NhatKyHeThong_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             LoadForm()
         Catch ex As Exception
