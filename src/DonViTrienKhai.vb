@@ -14,11 +14,11 @@ Public Class DonViTrienKhai
     End Sub
 
     Private Sub btnChonDD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChonDD.Click
-        Dim [oF] As New OpenFileDialog
-        [oF].Filter = "Picture files (*.png)|*.png|All files (*.*)|*.*"
-        [oF].RestoreDirectory = False
-        If [oF].ShowDialog = Windows.Forms.DialogResult.OK Then
-            txtImageLocation.aaText = [oF].FileName
+        Dim dlg As New OpenFileDialog
+        dlg.Filter = "Picture files (*.png)|*.png|All files (*.*)|*.*"
+        dlg.RestoreDirectory = False
+        If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
+            txtImageLocation.aaText = dlg.FileName
             ' The part after the last backslash or slash is the file name, e.g. "C:\img\logo.png" or
             ' "/img/logo.png" gives "logo.png".
             Dim arrData() As String = txtImageLocation.aaText.Split("\"c, "/"c)
