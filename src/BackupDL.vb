@@ -55,13 +55,13 @@ Public Class BackupDL
         ' khai bao bien
         Dim s1(), s2() As String
         Dim strSQL, strPhanMem As String
-        Dim oInsertData As sys_ConData.sys_ConData
+        Dim oDocFile As sys_ConData.sys_ConData
         Try
             Me.Cursor = Cursors.WaitCursor
             ' The path in the box is the target, picked with "..." or typed.
             FileName = txtFileName.aaText
-            oInsertData = New sys_ConData.sys_ConData
-            strPhanMem = oInsertData.DocFileText
+            oDocFile = New sys_ConData.sys_ConData
+            strPhanMem = oDocFile.DocFileText
             s1 = strPhanMem.Split(";")
             s2 = s1(1).Split("=")
             ' Single quotes in the path are doubled so it stays inside the T-SQL string; the file
