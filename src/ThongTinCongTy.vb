@@ -40,7 +40,7 @@ Public Class ThongTinCongTy
         End If
 
         If dlg_Font.ShowDialog = DialogResult.OK Then
-            txtFont.aaText = dlg_Font.Font.Name.ToString
+            txtFont.aaText = dlg_Font.Font.Name
             txtSize.aaText = dlg_Font.Font.Size.ToString
         End If
     End Sub
